@@ -78,15 +78,16 @@ stop() {
     [ -d "$RUN/pg" ] && runuser -u postgres -- "$PGBIN/pg_ctl" -D "$RUN/pg" -m fast stop >/dev/null 2>&1 || true
 }
 
+start() {
+    stop; install; build; database; serve
+}
+
 case "$1" in
-    start) stop; install; build; database; serve ;;
+    start) start ;;
     stop) stop ;;
     test)
-        stop; install; build; database; serve || { stop; exit 1; }
-        set +e
-        dotnet test tests/Tests.vbproj
-        status=$?
-        stop
-        exit $status ;;
+        trap stop EXIT
+        start
+        dotnet test tests/Tests.vbproj ;;
     *) echo "usage: $0 start|stop|test" >&2; exit 2 ;;
 esac
