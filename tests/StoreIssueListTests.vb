@@ -61,7 +61,8 @@ Public Class StoreIssueListTests
     Public Sub ChangingTheStoreCounterListsThatStoreAndKeepsIt()
         Dim changed = site.PostBack(site.GetPage(), "", "btnCounterChange", "2")
         Assert.Equal({"SS/2001"}, Site.IssueNumbers(changed))
-        Assert.Equal({"SS/2001"}, Site.IssueNumbers(site.GetPage()))
-        Assert.Contains("<option selected=""selected"" value=""2"">Surgical Store</option>", site.GetPage())
+        Dim reloaded = site.GetPage()
+        Assert.Equal({"SS/2001"}, Site.IssueNumbers(reloaded))
+        Assert.Contains("<option selected=""selected"" value=""2"">Surgical Store</option>", reloaded)
     End Sub
 End Class
