@@ -358,7 +358,7 @@ Namespace ASP
             target.SetDataBoundString(2, System.Convert.ToString(If(hdnCenteralHospital.Value = "Y", "", "HIDEHOS"), CultureInfo.CurrentCulture))
             target.SetDataBoundString(3, HtmlText(Container.DataItem("HOSPITAL")))
             target.SetDataBoundString(4, HtmlText(Container.DataItem("HOSPITAL")))
-            target.SetDataBoundString(5, HtmlText(If(Container.DataItem("TRANSFROM") = "STO", Container.DataItem("OUTLET"), Container.DataItem("OUTLET"))))
+            target.SetDataBoundString(5, HtmlText(Container.DataItem("OUTLET")))
             target.SetDataBoundString(6, System.Convert.ToString(If(Container.DataItem("TRANSFROM") = "STO", HtmlText(Me.TrimString(Container.DataItem("OUTLET"), 15)), "<span style='color: #037EEA;'>" & HtmlText(Me.TrimString(Container.DataItem("OUTLET"), 15)) & "</span>"), CultureInfo.CurrentCulture))
             target.SetDataBoundString(7, System.Convert.ToString(New GenFunction().GetDateString(CDate(Container.DataItem("SID_DATE")), "dd/MM/yyyy"), CultureInfo.CurrentCulture))
             target.SetDataBoundString(8, HtmlText(Container.DataItem("SIC_ISSUEDBY")))
