@@ -225,7 +225,6 @@ Namespace ASP
 
         Public Sub __DataBind__control5(ByVal sender As Object, ByVal e As System.EventArgs)
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-            Dim Container As RepeaterItem = CType(target.BindingContainer, RepeaterItem)
             target.SetDataBoundString(0, System.Convert.ToString(If(hdnCenteralHospital.Value = "Y", "", "HIDEHOS"), CultureInfo.CurrentCulture))
         End Sub
 
